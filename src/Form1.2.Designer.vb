@@ -1,0 +1,64 @@
+Partial Class Form1
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents HbtnAktivace As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+    Friend WithEvents KryptonPanel1 As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents KryptonManager1 As ComponentFactory.Krypton.Toolkit.KryptonManager
+    Friend WithEvents KryptonPalette1 As ComponentFactory.Krypton.Toolkit.KryptonPalette
+    Friend WithEvents KryptonContextMenuItems1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+    Friend WithEvents bgwAktualizaceAktivac As System.ComponentModel.BackgroundWorker
+    Friend WithEvents HbtnAktualNelze As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+    Friend WithEvents HbtnAktualizace As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+    Private WithEvents myGoldMenuButton As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+    Friend WithEvents niNotify As System.Windows.Forms.NotifyIcon
+    Friend WithEvents HbtnNeaktivováno As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+    Friend WithEvents timNeaktivováno As System.Windows.Forms.Timer
+    Friend WithEvents myGoldKontextMenu As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
+    Friend WithEvents KryptonContextMenuHeading2 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading
+    Friend WithEvents KryptonContextMenuItems5 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+    Friend WithEvents cmiMožnostiOkna As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents cmiAktualizace As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents cmiAktivace As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents cmiOProgramu As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents cmiZavřítProgram As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents bgSlot1 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents tempTrans1 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents hbtnSlot1 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents chbtnProbudit As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnInternet As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnUpload As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnDownload As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnZpráva As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnSpustit As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnHudba As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnOdhlásit As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnHibernovat As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnUspat As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnRestarovat As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents chbtnVypnout As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents KryptonCheckSet1 As ComponentFactory.Krypton.Toolkit.KryptonCheckSet
+    Friend WithEvents lblPopisAkce As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonHeader1 As ComponentFactory.Krypton.Toolkit.KryptonHeader
+    Friend WithEvents tbDatumČas As ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
+    Friend WithEvents tbCdSec As ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
+    Friend WithEvents tbCdMin As ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
+    Friend WithEvents tbCdHour As ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
+    Friend WithEvents tbDatumDatum As ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
+    Friend WithEvents tbČasČas As ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
+    Friend WithEvents rbCountDown As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbDateAndTime As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents rbTime As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents lblUpř3 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblUpř2 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblUpř1 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents tbUpř3 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents tbUpř2 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents tbUpř1 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents KryptonHeader2 As ComponentFactory.Krypton.Toolkit.KryptonHeader
+    Friend WithEvents KryptonLabel4 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonLabel3 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonLabel2 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonHeaderGroup1 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents ButtonSpecHeaderGroup1 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+
+End Class
