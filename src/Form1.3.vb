@@ -202,7 +202,7 @@ Partial Public Class Form1
 
     Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         InternCommand = "Možnosti okna"
-        raldaTroMenuButton.Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Checked
+        myGoldMenuButton.Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Checked
         ProgramForm.ShowDialog()
     End Sub
 
@@ -281,13 +281,13 @@ Partial Public Class Form1
 
     Private Sub KryptonButton2_Click_2(sender As System.Object, e As System.EventArgs)
         InternCommand = "O programu"
-        raldaTroMenuButton.Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Checked
+        myGoldMenuButton.Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Checked
         ProgramForm.ShowDialog()
     End Sub
 
     Private Sub KryptonButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        raldaTroMenuButton.Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Checked
-        form2.ShowDialog()
+        myGoldMenuButton.Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Checked
+        ProgramForm.ShowDialog()
     End Sub
 
 

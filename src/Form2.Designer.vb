@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class form2
+Partial Class ProgramForm
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     'Form overrides dispose to clean up the component list.
@@ -22,7 +22,7 @@ Partial Class form2
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(form2))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ProgramForm))
         Me.myGoldHeadico = New ComponentFactory.Krypton.Toolkit.ButtonSpecAny()
         Me.KryptonPanel1 = New ComponentFactory.Krypton.Toolkit.KryptonPanel()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
@@ -44,6 +44,10 @@ Partial Class form2
         Me.bgSlot5 = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
         Me.ButtonSpecHeaderGroup4 = New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup()
         Me.hbtnSlot5 = New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup()
+        Me.lblNejnovějšíVerze = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.gbOnlineAktivace = New System.Windows.Forms.GroupBox()
+        Me.gbOfflineAktivace = New System.Windows.Forms.GroupBox()
+        Me.lblAktivováno = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         CType(Me.KryptonPanel1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.KryptonPanel1.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
@@ -122,6 +126,7 @@ Partial Class form2
         '
         Me.bgSlot2.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup() {Me.HbtnAktualizovat, Me.ButtonSpecHeaderGroup1, Me.hbtnSlot2})
         Me.bgSlot2.HeaderPositionSecondary = ComponentFactory.Krypton.Toolkit.VisualOrientation.Top
+        Me.bgSlot2.Panel.Controls.Add(Me.lblNejnovějšíVerze)
         Me.bgSlot2.Location = New System.Drawing.Point(0, 36)
         Me.bgSlot2.Margin = New System.Windows.Forms.Padding(0, 0, 0, 3)
         Me.bgSlot2.MaximumSize = New System.Drawing.Size(864, 146)
@@ -152,10 +157,20 @@ Partial Class form2
         Me.hbtnSlot2.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.ArrowDown
         Me.hbtnSlot2.UniqueName = "896D7C2671D34ABCAE93091E44AF04D8"
         '
+        'lblNejnovějšíVerze
+        '
+        Me.lblNejnovějšíVerze.Location = New System.Drawing.Point(12, 12)
+        Me.lblNejnovějšíVerze.Name = "lblNejnovějšíVerze"
+        Me.lblNejnovějšíVerze.TabIndex = 0
+        Me.lblNejnovějšíVerze.Values.Text = "Nejnovější verze:"
+        '
         'bgSlot3
         '
         Me.bgSlot3.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup() {Me.HbtnAktivaceOnline, Me.ButtonSpecHeaderGroup2, Me.hbtnSlot3})
         Me.bgSlot3.HeaderPositionSecondary = ComponentFactory.Krypton.Toolkit.VisualOrientation.Top
+        Me.bgSlot3.Panel.Controls.Add(Me.gbOnlineAktivace)
+        Me.bgSlot3.Panel.Controls.Add(Me.gbOfflineAktivace)
+        Me.bgSlot3.Panel.Controls.Add(Me.lblAktivováno)
         Me.bgSlot3.Location = New System.Drawing.Point(0, 71)
         Me.bgSlot3.Margin = New System.Windows.Forms.Padding(0, 0, 0, 3)
         Me.bgSlot3.MaximumSize = New System.Drawing.Size(864, 192)
@@ -186,6 +201,30 @@ Partial Class form2
         Me.hbtnSlot3.Enabled = ComponentFactory.Krypton.Toolkit.ButtonEnabled.[True]
         Me.hbtnSlot3.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.ArrowDown
         Me.hbtnSlot3.UniqueName = "896D7C2671D34ABCAE93091E44AF04D8"
+        '
+        'gbOnlineAktivace
+        '
+        Me.gbOnlineAktivace.Location = New System.Drawing.Point(12, 6)
+        Me.gbOnlineAktivace.Name = "gbOnlineAktivace"
+        Me.gbOnlineAktivace.Size = New System.Drawing.Size(410, 96)
+        Me.gbOnlineAktivace.TabIndex = 0
+        Me.gbOnlineAktivace.Text = "Online aktivace"
+        '
+        'gbOfflineAktivace
+        '
+        Me.gbOfflineAktivace.Location = New System.Drawing.Point(436, 6)
+        Me.gbOfflineAktivace.Name = "gbOfflineAktivace"
+        Me.gbOfflineAktivace.Size = New System.Drawing.Size(410, 96)
+        Me.gbOfflineAktivace.TabIndex = 1
+        Me.gbOfflineAktivace.Text = "Offline aktivace"
+        '
+        'lblAktivováno
+        '
+        Me.lblAktivováno.Location = New System.Drawing.Point(12, 110)
+        Me.lblAktivováno.Name = "lblAktivováno"
+        Me.lblAktivováno.TabIndex = 2
+        Me.lblAktivováno.Values.Text = "Program je aktivován"
+        Me.lblAktivováno.Visible = False
         '
         'bgSlot4
         '
@@ -297,4 +336,8 @@ Partial Class form2
     Private WithEvents bgSlot5 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
     Friend WithEvents ButtonSpecHeaderGroup4 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
     Friend WithEvents hbtnSlot5 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents lblNejnovějšíVerze As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents gbOnlineAktivace As System.Windows.Forms.GroupBox
+    Friend WithEvents gbOfflineAktivace As System.Windows.Forms.GroupBox
+    Friend WithEvents lblAktivováno As ComponentFactory.Krypton.Toolkit.KryptonLabel
 End Class

@@ -1,5 +1,5 @@
 Imports Gold_TimeOff.workIni
-Public Class form2
+Public Class ProgramForm
 
     Dim apppath As String = My.Application.Info.DirectoryPath & "\"
     Dim ini As New IniReader(My.Application.Info.DirectoryPath & "\" & "set.ini")
