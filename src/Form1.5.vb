@@ -89,7 +89,7 @@ Partial Public Class Form1
         End If
 
         '// Kontrola upřesnění, pokud existují...
-        If lblUpř1.Text = "Cesta k souboru" Or lblUpř1.Text = "Cesta k programu" Or lblUpř1.Text = "Soubor k odeslání" Then
+        If lblUpř1.Text = "Cesta k souboru" Or lblUpř1.Text = "Cesta k programu" Or lblUpř1.Text = "Soubor pro odeslání" Then
             If My.Computer.FileSystem.FileExists(tbUpř1.Text) = False Then
                 lblErrorLog.Text = lblErrorLog.Text & vbNewLine & "Soubor z upřesnění neexistuje"
             End If
@@ -444,7 +444,7 @@ Partial Public Class Form1
         tbUpř2.Text = OpenFileDialog1.FileName
     End Sub
     Private Sub KryptonButton2_Click_4(sender As System.Object, e As System.EventArgs) Handles KryptonButton2.Click
-        If iniTask.ReadString(cbUloženéÚlohy.Text, "Akce", "KO") = "KO" Then
+        If iniTask.ReadString(KryptonTextBox1.Text, "Akce", "KO") <> "KO" Then
             KryptonMessageBox.Show("Úloha s tímto názvem již existuje. Zadejte jiný název nebo původní smažte", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return
         End If

@@ -118,9 +118,10 @@ Partial Public Class Form1
                 tbČasČas.Text = iniTask.ReadString(cbUloženéÚlohy.Text, "Čas", Nothing)
 
 
-            Case "Datum"
+            Case "Datum a čas"
                 rbDateAndTime.Checked = True
-                tbČasČas.Text = iniTask.ReadString(cbUloženéÚlohy.Text, "Datum", Nothing)
+                tbDatumDatum.Text = iniTask.ReadString(cbUloženéÚlohy.Text, "Datum", Nothing)
+                tbDatumČas.Text = iniTask.ReadString(cbUloženéÚlohy.Text, "Čas", Nothing)
 
             Case "Odpočet"
 

@@ -1,11 +1,12 @@
+Imports System.Collections.Concurrent
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Starts the program as a user does, through its My application on an STA thread of its own, with
-''' set.ini and Task.ini beside it as given; lets a test act on the running window and answer the
-''' boxes it shows, as a user would.
+''' Starts the program as a user does, through its My application, with set.ini and Task.ini beside
+''' it as given; lets a test act on the running window and answer the boxes it shows, as a user
+''' would.
 ''' </summary>
 Public Class App
     Implements IDisposable
@@ -13,21 +14,38 @@ Public Class App
     Public Shared ReadOnly Folder As String = Path.GetDirectoryName(GetType(Form1).Assembly.Location)
     Public Const ProxyPort As Integer = 18081
     Public ReadOnly Form As Form1
-    Private ReadOnly thread As Thread
+    Private ReadOnly ended As New ManualResetEventSlim
+
+    ''' <summary>
+    ''' The program's thread. Every start runs on this one STA thread, one after another, since
+    ''' Mono hands each background worker's completion to the first thread that ran windows.
+    ''' </summary>
+    Private Shared ReadOnly Starts As New BlockingCollection(Of Action)
 
     Shared Sub New()
         ' The update check goes out through this proxy, as http_proxy makes it do in the start
         ' command; nothing answers there unless a test starts the stand-in server on it.
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & ProxyPort, True)
+        Dim thread As New Thread(Sub()
+                                     For Each start As Action In Starts.GetConsumingEnumerable()
+                                         start()
+                                     Next
+                                 End Sub)
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.IsBackground = True
+        thread.Start()
     End Sub
 
     Public Sub New(Optional ByVal settings As String = "", Optional ByVal tasks As String = "")
         File.WriteAllText(Path.Combine(Folder, "set.ini"), settings)
         File.WriteAllText(Path.Combine(Folder, "Task.ini"), tasks)
-        thread = New Thread(Sub() Gold_TimeOff.My.MyApplication.Main(New String() {}))
-        thread.SetApartmentState(ApartmentState.STA)
-        thread.IsBackground = True
-        thread.Start()
+        Starts.Add(Sub()
+                       Try
+                           Gold_TimeOff.My.MyApplication.Main(New String() {})
+                       Finally
+                           ended.Set()
+                       End Try
+                   End Sub)
         Dim watch As Stopwatch = Stopwatch.StartNew()
         Do While Form Is Nothing
             If watch.Elapsed.TotalSeconds > 30 Then Throw New TimeoutException("the main window did not open")
@@ -70,7 +88,7 @@ Public Class App
 
     ''' <summary>
     ''' Waits for a box, types the text given into its text field if any, presses the button with
-    ''' the caption given and returns the box's message.
+    ''' the caption given, waits until the box is gone and returns its message.
     ''' </summary>
     Public Function Answer(ByVal button As String, Optional ByVal typed As String = Nothing) As String
         Dim found As Form = Nothing
@@ -78,17 +96,18 @@ Public Class App
                   found = Box()
                   Return found IsNot Nothing
               End Function)
-        Return [Get](Function()
-                         Dim message As String = String.Join(" ", found.Controls.OfType(Of Label)().Select(Function(l) l.Text))
-                         If typed IsNot Nothing Then found.Controls.OfType(Of TextBox)().Single().Text = typed
-                         found.BeginInvoke(New MethodInvoker(AddressOf found.Controls.OfType(Of Button)().Single(Function(b) b.Text = button).PerformClick))
-                         Return message
-                     End Function)
+        Dim message As String = [Get](Function()
+                                          If typed IsNot Nothing Then found.Controls.OfType(Of TextBox)().Single().Text = typed
+                                          found.BeginInvoke(New MethodInvoker(AddressOf found.Controls.OfType(Of Button)().Single(Function(b) b.Text = button).PerformClick))
+                                          Return String.Join(" ", found.Controls.OfType(Of Label)().Select(Function(l) l.Text))
+                                      End Function)
+        Until(Function() found.IsDisposed)
+        Return message
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Form.BeginInvoke(New MethodInvoker(AddressOf Form.Dispose))
-        thread.Join(10000)
+        If Not ended.Wait(10000) Then Throw New TimeoutException("the program did not end")
     End Sub
 
 End Class

@@ -7,8 +7,11 @@ Imports System.IO
 Module GtoWu
 
     Sub Main()
-        Dim file As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "daexch.txt")
-        Dim text As String = IO.File.ReadAllText(file).Trim()
+        ' The program starts it by a path with a backslash before its name, which Mono keeps as part of the name.
+        Dim location As String = Reflection.Assembly.GetEntryAssembly().Location.Replace("\"c, Path.DirectorySeparatorChar)
+        Dim file As String = Path.Combine(Path.GetDirectoryName(location), "daexch.txt")
+        ' Mono's RichTextBox saves its plain text with a line break wherever the box wraps it.
+        Dim text As String = IO.File.ReadAllText(file).Replace(vbCr, "").Replace(vbLf, "").Trim()
         Dim wake As Date
         Dim answer As String = "imported"
         If Not Date.TryParse(text, wake) Then
