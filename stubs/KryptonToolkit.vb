@@ -730,6 +730,7 @@ Namespace Global.ComponentFactory.Krypton.Toolkit
         Private Sub Button_Click(ByVal sender As Object, ByVal e As EventArgs)
             RaiseEvent Click(Me, e)
             If KryptonContextMenu IsNot Nothing Then
+                If Button.ContextMenuStrip IsNot Nothing Then Button.ContextMenuStrip.Dispose()
                 Button.ContextMenuStrip = KryptonContextMenu.Build()
                 Button.ContextMenuStrip.Show(Button, New Point(0, Button.Height))
             End If

@@ -12,9 +12,8 @@ Public Class App
     Implements IDisposable
 
     Public Shared ReadOnly Folder As String = Path.GetDirectoryName(GetType(Form1).Assembly.Location)
-    Public Const ProxyPort As Integer = 18081
     Public ReadOnly Form As Form1
-    Private ReadOnly ended As New ManualResetEventSlim
+    Private ReadOnly finished As New ManualResetEventSlim
 
     ''' <summary>
     ''' The program's thread. Every start runs on this one STA thread, one after another, since
@@ -23,9 +22,6 @@ Public Class App
     Private Shared ReadOnly Starts As New BlockingCollection(Of Action)
 
     Shared Sub New()
-        ' The update check goes out through this proxy, as http_proxy makes it do in the start
-        ' command; nothing answers there unless a test starts the stand-in server on it.
-        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & ProxyPort, True)
         Dim thread As New Thread(Sub()
                                      For Each start As Action In Starts.GetConsumingEnumerable()
                                          start()
@@ -36,14 +32,19 @@ Public Class App
         thread.Start()
     End Sub
 
-    Public Sub New(Optional ByVal settings As String = "", Optional ByVal tasks As String = "")
+    ''' <param name="webPort">
+    ''' The update check goes out through a proxy on this port, as http_proxy makes it do in the start
+    ''' command; nothing answers on the default one.
+    ''' </param>
+    Public Sub New(Optional ByVal settings As String = "", Optional ByVal tasks As String = "", Optional ByVal webPort As Integer = 18081)
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & webPort, True)
         File.WriteAllText(Path.Combine(Folder, "set.ini"), settings)
         File.WriteAllText(Path.Combine(Folder, "Task.ini"), tasks)
         Starts.Add(Sub()
                        Try
                            Gold_TimeOff.My.MyApplication.Main(New String() {})
                        Finally
-                           ended.Set()
+                           finished.Set()
                        End Try
                    End Sub)
         Dim watch As Stopwatch = Stopwatch.StartNew()
@@ -105,9 +106,52 @@ Public Class App
         Return message
     End Function
 
+    ''' <summary>The visible button of a window's caption with the text given.</summary>
+    Public Function CaptionButton(ByVal window As Form, ByVal text As String) As Button
+        Return [Get](Function() window.Controls.OfType(Of KryptonHeader)().First().Controls.OfType(Of Button)().First(Function(b) b.Visible AndAlso b.Text = text))
+    End Function
+
+    ''' <summary>Opens the menu of the caption's menu button and clicks its item, without waiting.</summary>
+    Public Sub Menu(ByVal item As String)
+        Dim button As Button = [Get](Function() Form.Controls.OfType(Of KryptonHeader)().First().Controls.OfType(Of Button)().First(Function(b) b.Dock = DockStyle.Left))
+        [Do](AddressOf button.PerformClick)
+        Dim strip As ContextMenuStrip = [Get](Function() button.ContextMenuStrip)
+        Dim entry As ToolStripItem = [Get](Function() strip.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = item))
+        Form.BeginInvoke(New MethodInvoker(Sub()
+                                               strip.Close()
+                                               entry.PerformClick()
+                                           End Sub))
+    End Sub
+
+    ''' <summary>Waits for the options dialog to show.</summary>
+    Public Function Dialog() As ProgramForm
+        Dim found As ProgramForm = Nothing
+        Until(Function()
+                  found = Application.OpenForms.OfType(Of ProgramForm)().FirstOrDefault(Function(f) f.Visible)
+                  Return found IsNot Nothing
+              End Function)
+        Return found
+    End Function
+
+    Public Sub CloseDialog(ByVal dialog As ProgramForm)
+        [Do](AddressOf CaptionButton(dialog, "✕").PerformClick)
+        Until(Function() Not dialog.Visible)
+    End Sub
+
+    ''' <summary>Waits until the program has ended.</summary>
+    Public Sub Ended()
+        If Not finished.Wait(10000) Then Throw New TimeoutException("the program did not end")
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        If finished.IsSet Then Exit Sub
+        ' A test that failed may have left a box or the dialog open: it is closed first.
+        For Each open As Form In [Get](Function() Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot Form AndAlso f.Visible).ToArray())
+            Form.BeginInvoke(New MethodInvoker(AddressOf open.Close))
+            Until(Function() Not open.Visible)
+        Next
         Form.BeginInvoke(New MethodInvoker(AddressOf Form.Dispose))
-        If Not ended.Wait(10000) Then Throw New TimeoutException("the program did not end")
+        If Not finished.Wait(10000) Then Throw New TimeoutException("the program did not end")
     End Sub
 
 End Class
