@@ -836,7 +836,11 @@ Namespace Global.ComponentFactory.Krypton.Toolkit
         Public Event Click As EventHandler
 
         Friend Overrides Sub AddTo(ByVal items As ToolStripItemCollection)
-            items.Add(Text, Nothing, Sub(sender, e) RaiseEvent Click(Me, e))
+            items.Add(Text, Nothing, Sub(sender, e)
+                                         ' The menu closes before the item's work, which may open a modal window.
+                                         DirectCast(DirectCast(sender, ToolStripItem).Owner, ToolStripDropDown).Close()
+                                         RaiseEvent Click(Me, e)
+                                     End Sub)
         End Sub
     End Class
 

@@ -75,8 +75,12 @@ Public Class App
     End Sub
 
     Public Sub Until(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 15)
+        Poll(Function() [Get](condition), seconds)
+    End Sub
+
+    Private Shared Sub Poll(ByVal condition As Func(Of Boolean), ByVal seconds As Integer)
         Dim watch As Stopwatch = Stopwatch.StartNew()
-        Do Until [Get](condition)
+        Do Until condition()
             If watch.Elapsed.TotalSeconds > seconds Then Throw New TimeoutException("waited " & seconds & " s in vain")
             Thread.Sleep(100)
         Loop
@@ -102,7 +106,7 @@ Public Class App
                                           found.BeginInvoke(New MethodInvoker(AddressOf found.Controls.OfType(Of Button)().Single(Function(b) b.Text = button).PerformClick))
                                           Return String.Join(" ", found.Controls.OfType(Of Label)().Select(Function(l) l.Text))
                                       End Function)
-        Until(Function() found.IsDisposed)
+        Poll(Function() found.IsDisposed, 15)
         Return message
     End Function
 
@@ -115,12 +119,8 @@ Public Class App
     Public Sub Menu(ByVal item As String)
         Dim button As Button = [Get](Function() Form.Controls.OfType(Of KryptonHeader)().First().Controls.OfType(Of Button)().First(Function(b) b.Dock = DockStyle.Left))
         [Do](AddressOf button.PerformClick)
-        Dim strip As ContextMenuStrip = [Get](Function() button.ContextMenuStrip)
-        Dim entry As ToolStripItem = [Get](Function() strip.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = item))
-        Form.BeginInvoke(New MethodInvoker(Sub()
-                                               strip.Close()
-                                               entry.PerformClick()
-                                           End Sub))
+        Dim entry As ToolStripItem = [Get](Function() button.ContextMenuStrip.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = item))
+        Form.BeginInvoke(New MethodInvoker(AddressOf entry.PerformClick))
     End Sub
 
     ''' <summary>Waits for the options dialog to show.</summary>

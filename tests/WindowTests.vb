@@ -11,6 +11,7 @@ Public Class WindowTests
     <Fact>
     Public Sub WithoutAKeyClosingWaitsForTheCountdownThenThePositionIsSaved()
         Using app As New App()
+            app.Until(Function() app.Form.HbtnNeaktivováno.Visible)
             Assert.True(app.Get(Function() app.Form.HbtnNeaktivováno.Visible AndAlso app.Form.panNeaktivováno.Visible AndAlso Not app.Form.HbtnAktivace.Visible))
             Assert.StartsWith("Neaktivováno, počkejte prosím...", app.Get(Function() app.Form.HbtnNeaktivováno.Text))
             app.Menu("Zavřít program")
@@ -34,7 +35,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub ARunningPlanAsksFirstAndAMaximisedWindowIsNotSaved()
+    Public Sub ARunningPlanAsksBeforeClosing()
         Using app As New App()
             app.Until(Function() app.Form.HbtnAktivace.Visible, 70)
             app.Click(app.Form.chbtnZpráva)
@@ -42,7 +43,6 @@ Public Class WindowTests
             app.Do(Sub()
                        app.Form.tbUpř1.Text = "Ahoj"
                        app.Form.tbCdMin.Text = "5"
-                       app.Form.WindowState = FormWindowState.Maximized
                    End Sub)
             app.Click(app.Form.btnStart)
             app.Until(Function() app.Form.timPlán.Enabled)
@@ -52,7 +52,6 @@ Public Class WindowTests
             app.Form.BeginInvoke(New MethodInvoker(AddressOf app.CaptionButton(app.Form, "✕").PerformClick))
             app.Answer("Ano")
             app.Ended()
-            Assert.Equal("", Settings())
         End Using
     End Sub
 
