@@ -44,6 +44,8 @@ Public Class App
                        Try
                            Gold_TimeOff.My.MyApplication.Main(New String() {})
                        Finally
+                           ' As when the process ends: the next start gets a new options dialog.
+                           Gold_TimeOff.My.MyProject.Forms.ProgramForm = Nothing
                            finished.Set()
                        End Try
                    End Sub)
@@ -119,6 +121,7 @@ Public Class App
     Public Sub Menu(ByVal item As String)
         Dim button As Button = [Get](Function() Form.Controls.OfType(Of KryptonHeader)().First().Controls.OfType(Of Button)().First(Function(b) b.Dock = DockStyle.Left))
         [Do](AddressOf button.PerformClick)
+        Until(Function() button.ContextMenuStrip IsNot Nothing AndAlso button.ContextMenuStrip.Visible)
         Dim entry As ToolStripItem = [Get](Function() button.ContextMenuStrip.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = item))
         Form.BeginInvoke(New MethodInvoker(AddressOf entry.PerformClick))
     End Sub
@@ -150,7 +153,11 @@ Public Class App
             Form.BeginInvoke(New MethodInvoker(AddressOf open.Close))
             Until(Function() Not open.Visible)
         Next
-        Form.BeginInvoke(New MethodInvoker(AddressOf Form.Dispose))
+        ' Ending the message loop as well: after a context menu Mono's loop may outlive the window.
+        Form.BeginInvoke(New MethodInvoker(Sub()
+                                               Form.Dispose()
+                                               Application.ExitThread()
+                                           End Sub))
         If Not finished.Wait(10000) Then Throw New TimeoutException("the program did not end")
     End Sub
 

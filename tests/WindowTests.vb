@@ -14,7 +14,7 @@ Public Class WindowTests
             app.Until(Function() app.Form.HbtnNeaktivováno.Visible)
             Assert.True(app.Get(Function() app.Form.HbtnNeaktivováno.Visible AndAlso app.Form.panNeaktivováno.Visible AndAlso Not app.Form.HbtnAktivace.Visible))
             Assert.StartsWith("Neaktivováno, počkejte prosím...", app.Get(Function() app.Form.HbtnNeaktivováno.Text))
-            app.Menu("Zavřít program")
+            app.Form.BeginInvoke(New MethodInvoker(AddressOf app.CaptionButton(app.Form, "✕").PerformClick))
             Assert.Equal("Program je neaktivován, počkejte prosím", app.Answer("OK"))
             Assert.True(app.Get(Function() app.Form.Visible))
 
