@@ -123,7 +123,8 @@ Public Class App
         [Do](AddressOf button.PerformClick)
         Until(Function() button.ContextMenuStrip IsNot Nothing AndAlso button.ContextMenuStrip.Visible)
         Dim entry As ToolStripItem = [Get](Function() button.ContextMenuStrip.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = item))
-        Form.BeginInvoke(New MethodInvoker(AddressOf entry.PerformClick))
+        Dim onClick As Reflection.MethodInfo = GetType(ToolStripItem).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Form.BeginInvoke(New MethodInvoker(Sub() onClick.Invoke(entry, {EventArgs.Empty})))
     End Sub
 
     ''' <summary>Waits for the options dialog to show.</summary>
