@@ -1,6 +1,6 @@
 ' Stand-in for Microsoft.WindowsAPICodePack.Taskbar (not served here): the Windows taskbar is part
 ' of the host shell, which this machine does not have. The progress state and jump list are taken
-' and kept, and nothing is shown.
+' and nothing is shown.
 Namespace Global.Microsoft.WindowsAPICodePack.Taskbar
 
     Public Enum TaskbarProgressBarState
@@ -12,10 +12,7 @@ Namespace Global.Microsoft.WindowsAPICodePack.Taskbar
 
         Public Shared ReadOnly Property Instance As New TaskbarManager
 
-        Private state As TaskbarProgressBarState
-
         Public Sub SetProgressState(ByVal state As TaskbarProgressBarState)
-            Me.state = state
         End Sub
     End Class
 
@@ -31,19 +28,14 @@ Namespace Global.Microsoft.WindowsAPICodePack.Taskbar
 
     Public Class JumpListCustomCategory
 
-        Private ReadOnly items As New List(Of JumpListLink)
-
         Public Sub New(ByVal name As String)
         End Sub
 
         Public Sub AddJumpListItems(ByVal ParamArray links As JumpListLink())
-            items.AddRange(links)
         End Sub
     End Class
 
     Public Class JumpList
-
-        Private ReadOnly categories As New List(Of JumpListCustomCategory)
 
         Public Shared Function CreateJumpList() As JumpList
             Return New JumpList
@@ -53,7 +45,6 @@ Namespace Global.Microsoft.WindowsAPICodePack.Taskbar
         End Sub
 
         Public Sub AddCustomCategories(ByVal ParamArray categories As JumpListCustomCategory())
-            Me.categories.AddRange(categories)
         End Sub
 
         Public Sub Refresh()
