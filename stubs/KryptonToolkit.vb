@@ -937,6 +937,17 @@ Namespace Global.ComponentFactory.Krypton.Toolkit
             End Set
         End Property
 
+        ''' <summary>Scales the size limits with the form, as Windows Forms does and Mono does not.</summary>
+        Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+            Dim minimum As Size = MinimumSize
+            Dim maximum As Size = MaximumSize
+            MinimumSize = New Size()
+            MaximumSize = New Size()
+            MyBase.ScaleControl(factor, specified)
+            MinimumSize = New Size(CInt(minimum.Width * factor.Width), CInt(minimum.Height * factor.Height))
+            MaximumSize = New Size(CInt(maximum.Width * factor.Width), CInt(maximum.Height * factor.Height))
+        End Sub
+
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
             caption.SendToBack()
             MyBase.OnLoad(e)
@@ -976,9 +987,10 @@ Namespace Global.ComponentFactory.Krypton.Toolkit
                 End Select
                 Dim left As Integer = If(picture Is Nothing, 12, 56)
                 If picture IsNot Nothing Then box.Controls.Add(New PictureBox With {.Image = picture.ToBitmap(), .Bounds = New Rectangle(12, 42, 32, 32)})
-                Dim message As New Label With {.Text = text, .AutoSize = True, .MaximumSize = New Size(420, 0), .Location = New Point(left, 44), .BackColor = Color.Transparent}
+                Dim message As New Label With {.Text = text, .Location = New Point(left, 44), .BackColor = Color.Transparent}
+                message.Size = TextRenderer.MeasureText(text, message.Font, New Size(420, 0), TextFormatFlags.WordBreak)
                 box.Controls.Add(message)
-                Dim y As Integer = 44 + Math.Max(message.PreferredSize.Height, 32) + 12
+                Dim y As Integer = 44 + Math.Max(message.Height, 32) + 12
                 If input IsNot Nothing Then
                     input.Bounds = New Rectangle(left, y, 300, 22)
                     box.Controls.Add(input)
@@ -987,7 +999,7 @@ Namespace Global.ComponentFactory.Krypton.Toolkit
                 Dim results As DialogResult() = {DialogResult.OK}
                 If buttons = MessageBoxButtons.YesNo Then results = {DialogResult.Yes, DialogResult.No}
                 If buttons = MessageBoxButtons.OKCancel Then results = {DialogResult.OK, DialogResult.Cancel}
-                Dim width As Integer = Math.Max(left + Math.Max(message.PreferredSize.Width, If(input Is Nothing, 0, 300)) + 12, 96 * results.Length + 24)
+                Dim width As Integer = Math.Max(left + Math.Max(message.Width, If(input Is Nothing, 0, 300)) + 12, 96 * results.Length + 24)
                 For i As Integer = 0 To results.Length - 1
                     Dim label As String = results(i).ToString()
                     If results(i) = DialogResult.Yes Then label = KryptonManager.Strings.Yes
