@@ -127,34 +127,23 @@ Public Class App
         Form.BeginInvoke(New MethodInvoker(Sub() onClick.Invoke(entry, {EventArgs.Empty})))
     End Sub
 
-    ''' <summary>
-    ''' Opens the options dialog through the caption's menu item given. Under Mono a click on the
-    ''' menu now and then goes nowhere, as a user's may; it is then clicked again.
-    ''' </summary>
-    Public Function MenuDialog(ByVal item As String) As ProgramForm
-        For attempt As Integer = 1 To 3
-            Menu(item)
-            Try
-                Return Dialog(5)
-            Catch ex As TimeoutException
-            End Try
-        Next
-        Return Dialog()
-    End Function
-
     ''' <summary>Waits for the options dialog to show.</summary>
-    Public Function Dialog(Optional ByVal seconds As Integer = 15) As ProgramForm
+    Public Function Dialog() As ProgramForm
         Dim found As ProgramForm = Nothing
         Until(Function()
                   found = Application.OpenForms.OfType(Of ProgramForm)().FirstOrDefault(Function(f) f.Visible)
                   Return found IsNot Nothing
-              End Function, seconds)
+              End Function)
         Return found
     End Function
 
+    ''' <summary>
+    ''' Closes the options dialog and waits until its ShowDialog has returned: the dialog hides
+    ''' before that, and under Mono a ShowDialog of it while the last one still returns fails.
+    ''' </summary>
     Public Sub CloseDialog(ByVal dialog As ProgramForm)
         [Do](AddressOf CaptionButton(dialog, "✕").PerformClick)
-        Until(Function() Not dialog.Visible)
+        Until(Function() Not dialog.Visible AndAlso Not dialog.Modal)
     End Sub
 
     ''' <summary>Waits until the program has ended.</summary>

@@ -49,7 +49,8 @@ Public Class UpdateTests
     Public Sub TheMenuOpensTheOptionsDialogAtTheSlotOfItsCommand()
         Using app As New App()
             For Each command As KeyValuePair(Of String, Integer) In {New KeyValuePair(Of String, Integer)("Možnosti okna", 4), New KeyValuePair(Of String, Integer)("O programu", 1), New KeyValuePair(Of String, Integer)("Aktivace", 3), New KeyValuePair(Of String, Integer)("Aktualizace", 0)}
-                Dim dialog As ProgramForm = app.MenuDialog(command.Key)
+                app.Menu(command.Key)
+                Dim dialog As ProgramForm = app.Dialog()
                 Dim arrows As PaletteButtonSpecStyle() = app.Get(Function() {dialog.hbtnSlot1.Type, dialog.hbtnSlot2.Type, dialog.hbtnSlot3.Type, dialog.hbtnSlot4.Type})
                 For slot As Integer = 1 To 4
                     Assert.Equal(If(slot = command.Value, PaletteButtonSpecStyle.ArrowUp, PaletteButtonSpecStyle.ArrowDown), arrows(slot - 1))
