@@ -54,10 +54,9 @@ Partial Public Class Form1
         ' is Normal, so its size is not stored.
         If Me.Size.Width = My.Computer.Screen.WorkingArea.Width And Me.Size.Height = My.Computer.Screen.WorkingArea.Height Then Exit Sub 'Pokud je okno maxilamizované neukládat
         If Me.WindowState = FormWindowState.Maximized Or Me.WindowState = FormWindowState.Minimized Then Exit Sub 'Pokud je okno maximalizované nebo minimalizované neukládat
-        ' A width of exactly half the working area counts as snapped to half the screen and is not
-        ' saved, e.g. 1920 / 2 = 960. The division gives a Double, so with an odd working width
-        ' such as 1367 (683.5) this never matches.
-        If Me.Size.Width = My.Computer.Screen.WorkingArea.Width / 2 Then Exit Sub
+        ' A width within a pixel of half the working area counts as snapped to half the screen and
+        ' is not saved, e.g. 960 of 1920, or 683 and 684 of an odd working width such as 1367.
+        If Math.Abs(Me.Size.Width - My.Computer.Screen.WorkingArea.Width / 2) < 1 Then Exit Sub
 
         ' The position and size are stored as LocX, LocY, SizX and SizY under General. They are
         ' written only after every skip check above has passed.

@@ -29,9 +29,9 @@ Partial Public Class Form1
         ElseIf GrStyle = "2010 Black" Then
             KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2010Black
         ElseIf GrStyle = "2003 Office" Then
-            KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.ProfessionalSystem
+            KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.ProfessionalOffice2003
         ElseIf GrStyle = "SparkleBlue" Then
-            KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2010Black
+            KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.SparkleBlue
         ElseIf GrStyle = "System" Then
             KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Global
         End If
@@ -63,8 +63,9 @@ Partial Public Class Form1
 
     Private Sub Form1_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         Try
-            My.Computer.FileSystem.CreateDirectory(My.Application.Info.DirectoryPath + "\" + CStr(Now.Month))
-            My.Computer.FileSystem.DeleteDirectory(My.Application.Info.DirectoryPath + "\" + CStr(Now.Month), FileIO.DeleteDirectoryOption.DeleteAllContents)
+            Dim Zkouška As String = My.Application.Info.DirectoryPath + "\" + IO.Path.GetRandomFileName()
+            My.Computer.FileSystem.CreateDirectory(Zkouška)
+            My.Computer.FileSystem.DeleteDirectory(Zkouška, FileIO.DeleteDirectoryOption.DeleteAllContents)
         Catch ex As Exception
             ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show("Program bude restartován s příslušným oprávněním", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Try
@@ -74,6 +75,7 @@ Partial Public Class Form1
             End Try
             InternCommand = "Application.Exit"
             Application.Exit()
+            Exit Sub
         End Try
 
 
@@ -97,8 +99,9 @@ Partial Public Class Form1
                 netverze = LineInput(1)
                 FileClose(1)
             Catch ex As Exception
+                FileClose(1)
                 netverze = "0.01"
-                HbtnAktualNelze.Visible = True
+                Invoke(Sub() HbtnAktualNelze.Visible = True)
             End Try
 
         Catch ex As Exception
@@ -194,6 +197,7 @@ Partial Public Class Form1
             Try
                 Process.Start("http:\\program-web.example")
             Catch Ex As Exception
+                ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show("Chyba: " + Ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             End Try
 

@@ -78,6 +78,7 @@ Partial Public Class Form1
                     lblErrorLog.Text = lblErrorLog.Text & vbNewLine & "Plán musí mít alespoň 5 sekund"
                 End If
             Catch ex As Exception
+                lblErrorLog.Text = lblErrorLog.Text & vbNewLine & "Odpočet je chybně zadán"
             End Try
 
         ElseIf rbCPU.Checked = True Then '// Pokud je zaškrtneno nastavení Zatížení CPU
@@ -150,6 +151,7 @@ Partial Public Class Form1
             Catch ex As Exception
                 lblErrorLog.Text = lblErrorLog.Text & vbNewLine & "Cesta pro uložení souboru je neplatná"
             End Try
+            DlRichText.Dispose()
         ElseIf AktivníÚloha(0) = "Web" Then
             Dim WebVal As Boolean
             Try
@@ -363,13 +365,13 @@ Partial Public Class Form1
         tbCpuSec.Text = lblCpuDefault.Text
     End Sub
     Private Sub rbTime_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTime.CheckedChanged
-        AktivníÚloha(1) = "Čas"
+        If rbTime.Checked = True Then AktivníÚloha(1) = "Čas"
     End Sub
     Private Sub rbDateAndTime_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbDateAndTime.CheckedChanged
-        AktivníÚloha(1) = "Datum a čas"
+        If rbDateAndTime.Checked = True Then AktivníÚloha(1) = "Datum a čas"
     End Sub
     Private Sub rbCountDown_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCountDown.CheckedChanged
-        AktivníÚloha(1) = "Odpočet"
+        If rbCountDown.Checked = True Then AktivníÚloha(1) = "Odpočet"
     End Sub
     Private Sub KryptonHeaderGroup1_Panel_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles KryptonHeaderGroup1.Paint
 
@@ -430,18 +432,21 @@ Partial Public Class Form1
     End Sub
 
     Private Sub KryptonButton3_Click_1(sender As System.Object, e As System.EventArgs) Handles btnSave2.Click
-        SaveFileDialog1.ShowDialog()
-        tbUpř2.Text = SaveFileDialog1.FileName
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+            tbUpř2.Text = SaveFileDialog1.FileName
+        End If
     End Sub
 
     Private Sub KryptonButton2_Click_3(sender As System.Object, e As System.EventArgs) Handles btnOpen1.Click
-        OpenFileDialog1.ShowDialog()
-        tbUpř1.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            tbUpř1.Text = OpenFileDialog1.FileName
+        End If
     End Sub
 
     Private Sub KryptonButton4_Click(sender As System.Object, e As System.EventArgs) Handles btnOpen2.Click
-        OpenFileDialog1.ShowDialog()
-        tbUpř2.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            tbUpř2.Text = OpenFileDialog1.FileName
+        End If
     End Sub
     Private Sub KryptonButton2_Click_4(sender As System.Object, e As System.EventArgs) Handles KryptonButton2.Click
         If iniTask.ReadString(KryptonTextBox1.Text, "Akce", "KO") <> "KO" Then

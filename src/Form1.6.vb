@@ -249,7 +249,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub KryptonRadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCPU.CheckedChanged
-        AktivníÚloha(1) = "CPU"
+        If rbCPU.Checked = True Then AktivníÚloha(1) = "CPU"
     End Sub
 
     Private Sub ButtonSpecHeaderGroup5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSpecHeaderGroup5.Click

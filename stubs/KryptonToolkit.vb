@@ -81,12 +81,14 @@ Namespace Global.ComponentFactory.Krypton.Toolkit
     Public Enum PaletteMode
         [Global]
         ProfessionalSystem
+        ProfessionalOffice2003
         Office2007Blue
         Office2007Silver
         Office2007Black
         Office2010Blue
         Office2010Silver
         Office2010Black
+        SparkleBlue
     End Enum
 
     Public Enum PaletteModeManager
@@ -218,7 +220,8 @@ Namespace Global.ComponentFactory.Krypton.Toolkit
             {&HFF535353, &HFF747474, &HFF3C3C3C, &HFFFFFFFF, &HFF1E1E1E},
             {&HFFCFDDEE, &HFFF0F6FC, &HFFC6D8EE, &HFF1E395B, &HFF849EC0},
             {&HFFE9ECEF, &HFFFAFAFB, &HFFDBDFE4, &HFF3B3B3B, &HFFA4ABB2},
-            {&HFF717171, &HFFA0A0A0, &HFF5A5A5A, &HFFFFFFFF, &HFF323232}}
+            {&HFF717171, &HFFA0A0A0, &HFF5A5A5A, &HFFFFFFFF, &HFF323232},
+            {&HFF2B3E5C, &HFF4F6F9F, &HFF1E2D44, &HFFFFFFFF, &HFF15202F}}
 
         Public Sub New(ByVal container As IContainer)
             container.Add(Me)

@@ -40,8 +40,8 @@ Public Class UpdateTests
             Assert.Equal("Nejnovější verze: 0.01", LatestVersion(app))
             app.Form.BeginInvoke(New MethodInvoker(AddressOf app.CaptionButton(app.Form, "Aktualizace").PerformClick))
             Assert.StartsWith("Nepodařilo se zkontrolovat aktualizaci.", app.Answer("Ano"))
-            Thread.Sleep(500)
-            Assert.Null(app.Box())
+            ' Mono cannot open an address; the failure is shown.
+            Assert.StartsWith("Chyba: ", app.Answer("OK"))
         End Using
     End Sub
 
