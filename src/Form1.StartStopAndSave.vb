@@ -4,7 +4,7 @@ Imports Microsoft.WindowsAPICodePack.Taskbar
 Partial Public Class Form1
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    Private Sub KryptonButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
+    Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
         '// Krok 1 - načtení a uložení hodnot + kontrola
         lblErrorLog.Text = "Error:"
         ' Keeps the CPU seconds value from before the start. The stop handler copies it back,
@@ -293,7 +293,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub KryptonButton2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
+    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         ' Stop undoes everything the start locked. Other handlers also call it to unlock the form.
         ProgressBar1.Style = ProgressBarStyle.Blocks
         Try
@@ -373,7 +373,7 @@ Partial Public Class Form1
     Private Sub rbCountDown_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCountDown.CheckedChanged
         If rbCountDown.Checked = True Then AktivníÚloha(1) = "Odpočet"
     End Sub
-    Private Sub KryptonHeaderGroup1_Panel_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles KryptonHeaderGroup1.Paint
+    Private Sub KryptonHeaderGroup1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles KryptonHeaderGroup1.Paint
 
     End Sub
 
@@ -405,12 +405,12 @@ Partial Public Class Form1
             timWakeup.Interval = 2500 'Nastavení intervalu na poslední
             timWakeup.Enabled = False 'Vypnutí itvervalu
             KryptonMessageBox.Show("Probouzení nastaveno") 'Zapnutí zprávy.
-            KryptonButton2_Click_1(Nothing, Nothing) 'Simulace vypnutí, nahoře
+            btnStop_Click(Nothing, Nothing) 'Simulace vypnutí, nahoře
         ElseIf RichTextBox1.Text.Length > 19 Then
             timWakeup.Interval = 2500 'Nastavení intervalu na poslední
             timWakeup.Enabled = False 'Vypnutí itvervalu
             KryptonMessageBox.Show(RichTextBox1.Text, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            KryptonButton2_Click_1(Nothing, Nothing) 'Simulace vypnutí, nahoře
+            btnStop_Click(Nothing, Nothing) 'Simulace vypnutí, nahoře
         End If
 
         ' Each tick moves the interval one step through 2500, 2000, 1500, 1000 and 3500 ms. When
@@ -427,23 +427,23 @@ Partial Public Class Form1
         ElseIf timWakeup.Interval = 3500 Then
             timWakeup.Interval = 2500
             timWakeup.Enabled = False
-            KryptonButton2_Click_1(Nothing, Nothing) 'Simulace vypnutí, nahoře
+            btnStop_Click(Nothing, Nothing) 'Simulace vypnutí, nahoře
         End If
     End Sub
 
-    Private Sub KryptonButton3_Click_1(sender As System.Object, e As System.EventArgs) Handles btnSave2.Click
+    Private Sub btnSave2_Click(sender As System.Object, e As System.EventArgs) Handles btnSave2.Click
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             tbUpř2.Text = SaveFileDialog1.FileName
         End If
     End Sub
 
-    Private Sub KryptonButton2_Click_3(sender As System.Object, e As System.EventArgs) Handles btnOpen1.Click
+    Private Sub btnOpen1_Click(sender As System.Object, e As System.EventArgs) Handles btnOpen1.Click
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             tbUpř1.Text = OpenFileDialog1.FileName
         End If
     End Sub
 
-    Private Sub KryptonButton4_Click(sender As System.Object, e As System.EventArgs) Handles btnOpen2.Click
+    Private Sub btnOpen2_Click(sender As System.Object, e As System.EventArgs) Handles btnOpen2.Click
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             tbUpř2.Text = OpenFileDialog1.FileName
         End If
@@ -461,7 +461,7 @@ Partial Public Class Form1
 
         ' Runs the full start validation. timPlán is enabled only if every check passed, so it
         ' serves as the success flag.
-        KryptonButton1_Click_1(Nothing, Nothing)
+        btnStart_Click(Nothing, Nothing)
 
         If timPlán.Enabled = True Then
             ' The timer is stopped at once, so saving a task never runs its plan.
@@ -480,15 +480,15 @@ Partial Public Class Form1
             ' them.
             iniTask.Write(KryptonTextBox1.Text, "CpuP", tbCpuProc.Text)
             iniTask.Write(KryptonTextBox1.Text, "CpuS", tbCpuSec.Text)
-            KryptonButton2_Click_1(Nothing, Nothing)
+            btnStop_Click(Nothing, Nothing)
             KryptonTextBox1.Text = ""
             KryptonMessageBox.Show("Úloha uložena", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            KryptonButton2_Click_1(Nothing, Nothing)
+            btnStop_Click(Nothing, Nothing)
             KryptonMessageBox.Show("Úloha nebyla uložena", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
 
         ' Reloads the saved task list so it includes the new section.
-        LoadSvaedTask()
+        LoadSavedTask()
     End Sub
 End Class

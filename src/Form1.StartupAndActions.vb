@@ -48,11 +48,11 @@ Partial Public Class Form1
         Next
         CommandInputArg = commandArgString
 
-        LoadSvaedTask()
+        LoadSavedTask()
 
     End Sub
 
-    Sub LoadSvaedTask()
+    Sub LoadSavedTask()
         cbUloženéÚlohy.Items.Clear()
         For i As Integer = 0 To iniTask.GetSectionNames.Count - 1
 
@@ -228,7 +228,7 @@ Partial Public Class Form1
         Me.WindowState = FormWindowState.Normal
     End Sub
 
-    Sub zápsiJumplistu()
+    Sub zápisJumplistu()
 
         Try
             MYjumplist = JumpList.CreateJumpList()

@@ -90,15 +90,13 @@ Partial Public Class Form1
                     chbtnProbudit_Click(Nothing, Nothing)
 
 
-                ' KryptonCheckButton2_Click is the handler wired to chbtnMonitorV, and
-                ' KryptonCheckButton1_Click the one wired to chbtnMonitorZ.
                 Case "MonitorV"
                     chbtnMonitorV.Checked = True
-                    KryptonCheckButton2_Click(Nothing, Nothing)
+                    chbtnMonitorV_Click(Nothing, Nothing)
 
                 Case "MonitorZ"
                     chbtnMonitorZ.Checked = True
-                    KryptonCheckButton1_Click(Nothing, Nothing)
+                    chbtnMonitorZ_Click(Nothing, Nothing)
 
             End Select
         Catch ex As Exception
@@ -160,7 +158,7 @@ Partial Public Class Form1
         KryptonMessageBox.Show("Smazáno", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         ' Reload the list so the deleted task no longer appears in the combo box.
-        LoadSvaedTask()
+        LoadSavedTask()
     End Sub
 
 
@@ -218,7 +216,7 @@ Partial Public Class Form1
         Me.Close()
     End Sub
 
-    Private Sub KryptonCheckButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbtnMonitorV.Click
+    Private Sub chbtnMonitorV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbtnMonitorV.Click
         lblPopisAkce.Text = "Popis akce: Vypne monitor (do pohotovostního režimu)"
         lblUpř1.Text = "Upřesnění"
         lblUpř2.Text = "Upřesnění"
@@ -232,7 +230,7 @@ Partial Public Class Form1
         btnSave2.Enabled = False
     End Sub
 
-    Private Sub KryptonCheckButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbtnMonitorZ.Click
+    Private Sub chbtnMonitorZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbtnMonitorZ.Click
         lblPopisAkce.Text = "Popis akce: Spustí monitor (z pohotovostního režimu)"
         lblUpř1.Text = "Upřesnění"
         lblUpř2.Text = "Upřesnění"
@@ -244,11 +242,11 @@ Partial Public Class Form1
         btnSave2.Enabled = False
     End Sub
 
-    Private Sub bgSlot1_Panel_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles bgSlot1.Paint
+    Private Sub bgSlot1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles bgSlot1.Paint
 
     End Sub
 
-    Private Sub KryptonRadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCPU.CheckedChanged
+    Private Sub rbCPU_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCPU.CheckedChanged
         If rbCPU.Checked = True Then AktivníÚloha(1) = "CPU"
     End Sub
 

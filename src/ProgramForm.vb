@@ -71,7 +71,7 @@ Public Class ProgramForm
     ''' The arrow type is the only open/closed state. ArrowDown means the panel is collapsed to its
     ''' minimum size.
     ''' </summary>
-    Private Sub ButtonSpecHeaderGroup1_Click(sender As System.Object, e As System.EventArgs) Handles hbtnSlot1.Click
+    Private Sub hbtnSlot1_Click(sender As System.Object, e As System.EventArgs) Handles hbtnSlot1.Click
 
         If Me.hbtnSlot1.Type = Global.ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.ArrowDown Then
             Me.bgSlot1.Size = bgSlot1.MaximumSize
@@ -84,7 +84,7 @@ Public Class ProgramForm
         AutoScrollBar()
     End Sub
 
-    Private Sub ButtonSpecHeaderGroup2_Click(sender As System.Object, e As System.EventArgs) Handles hbtnSlot2.Click
+    Private Sub hbtnSlot2_Click(sender As System.Object, e As System.EventArgs) Handles hbtnSlot2.Click
         If Me.hbtnSlot2.Type = Global.ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.ArrowDown Then
             Me.bgSlot2.Size = bgSlot2.MaximumSize
             Me.hbtnSlot2.Type = Global.ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.ArrowUp
@@ -94,7 +94,7 @@ Public Class ProgramForm
         End If
         AutoScrollBar()
     End Sub
-    Private Sub ButtonSpecHeaderGroup5_Click(sender As System.Object, e As System.EventArgs) Handles hbtnSlot3.Click
+    Private Sub hbtnSlot3_Click(sender As System.Object, e As System.EventArgs) Handles hbtnSlot3.Click
         If Me.hbtnSlot3.Type = Global.ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.ArrowDown Then
             Me.bgSlot3.Size = bgSlot3.MaximumSize
             Me.hbtnSlot3.Type = Global.ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.ArrowUp
@@ -104,7 +104,7 @@ Public Class ProgramForm
         End If
         AutoScrollBar()
     End Sub
-    Private Sub bgbtnText_Click(sender As System.Object, e As System.EventArgs) Handles hbtnSlot5.Click
+    Private Sub hbtnSlot5_Click(sender As System.Object, e As System.EventArgs) Handles hbtnSlot5.Click
         If Me.hbtnSlot5.Type = Global.ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.ArrowDown Then
             Me.bgSlot5.Size = bgSlot4.MaximumSize
             Me.hbtnSlot5.Type = Global.ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.ArrowUp
@@ -114,7 +114,7 @@ Public Class ProgramForm
         End If
         AutoScrollBar()
     End Sub
-    Private Sub bgbtnNastavení_Click(sender As System.Object, e As System.EventArgs) Handles hbtnSlot4.Click
+    Private Sub hbtnSlot4_Click(sender As System.Object, e As System.EventArgs) Handles hbtnSlot4.Click
         If Me.hbtnSlot4.Type = Global.ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.ArrowDown Then
             Me.bgSlot4.Size = bgSlot4.MaximumSize
             Me.hbtnSlot4.Type = Global.ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.ArrowUp
