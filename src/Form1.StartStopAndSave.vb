@@ -66,8 +66,8 @@ Partial Public Class Form1
                 tbCdSec.Text = 0
                 ' Rewrites the fields in normalized form. 5475 s becomes 1 h (5475 / 3600 = 1.52,
                 ' truncated), 31 min ((5475 - 3600) / 60 = 31.25, truncated) and 15 s.
-                tbCdHour.Text = Int(CStr(Sekundy / 3600))
-                tbCdMin.Text = Int(CStr((Sekundy - (Int(tbCdHour.Text) * 3600)) / 60))
+                tbCdHour.Text = Int(Sekundy / 3600)
+                tbCdMin.Text = Int((Sekundy - (Int(tbCdHour.Text) * 3600)) / 60)
                 tbCdSec.Text = Sekundy - (tbCdHour.Text * 3600) - (tbCdMin.Text * 60)
                 ' The total seconds are kept in the task so a saved task stores the countdown as a
                 ' single number.
@@ -191,10 +191,8 @@ Partial Public Class Form1
         Else
             '// Krok 2 - nastavení stavu
             lblErrorLog.Text = ""
-            Dim StateCommonColor As Color
-            ' A Color that was never assigned is Color.Empty, which clears the red error border
-            ' left from a failed attempt.
-            KryptonGroup2.StateCommon.Border.Color1 = StateCommonColor
+            ' Color.Empty clears the red error border left from a failed attempt.
+            KryptonGroup2.StateCommon.Border.Color1 = Color.Empty
             ProgressBar1.Style = ProgressBarStyle.Marquee
             Try
                 TaskbarManager.Instance.SetProgressState(TaskbarProgressBarState.Indeterminate)

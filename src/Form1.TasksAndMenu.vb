@@ -130,8 +130,8 @@ Partial Public Class Form1
                 ' Hours must be filled before minutes and seconds, because the next two lines read
                 ' tbCdHour.Text back. For 3725 seconds: 3725 / 3600 = 1.03 gives 1 hour, (3725 -
                 ' 3600) / 60 = 2.08 gives 2 minutes, and 3725 - 3600 - 120 leaves 5 seconds.
-                tbCdHour.Text = Int(CStr(SECCount / (60 * 60)))
-                tbCdMin.Text = Int(CStr((SECCount - Int(tbCdHour.Text) * (60 * 60)) / 60))
+                tbCdHour.Text = Int(SECCount / (60 * 60))
+                tbCdMin.Text = Int((SECCount - Int(tbCdHour.Text) * (60 * 60)) / 60)
                 tbCdSec.Text = SECCount - tbCdHour.Text * (60 * 60) - tbCdMin.Text * 60
 
             Case "CPU"

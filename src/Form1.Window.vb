@@ -15,7 +15,7 @@ Partial Public Class Form1
 
         ' The requested state is passed as the message's last argument. SendMessage waits until
         ' the message is handled, so this call can block.
-        SendMessage(-1, WM_SYSCOMMAND, SC_MONITORPOWER, state)
+        SendMessage(HWND_TOPMOST, WM_SYSCOMMAND, SC_MONITORPOWER, state)
 
     End Sub
 
